@@ -1,0 +1,4 @@
+Partial Class MAConfig
+
+
+End Class

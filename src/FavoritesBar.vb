@@ -46,6 +46,8 @@ Public Class FavoritesBar
     Private Sub OpenFavoritesConfig(ByVal filename As String)
         ' A failure is only shown to the user; Load still goes on to LoadProperties.
         Try
+            ' The folder is made here so that the first change can be saved.
+            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(filename))
             FavoritesConfig.DS.ConfigFile = filename
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)

@@ -266,7 +266,9 @@ Public Class FavoritesButton
     Private Sub btnKey_GotFocus(sender As Object, e As EventArgs) Handles btnKey.GotFocus
 
         'Set the tooltip to the name of the function
-        ttButton.Show(ttButton.GetToolTip(btnKey), btnKey)
+        ' Windows shows nothing for an empty tooltip; Mono shows an empty one, which takes the
+        ' pointer and makes the key take focus again and again.
+        If ttButton.GetToolTip(btnKey) <> "" Then ttButton.Show(ttButton.GetToolTip(btnKey), btnKey)
     End Sub
 
     'Button Lost Focus
@@ -278,7 +280,7 @@ Public Class FavoritesButton
     'Open File Location Menu Items
     Private Sub cmsKeyOpenfilelocation_Click(sender As Object, e As EventArgs) Handles cmsKeyOpenfilelocation.Click
 
-        Dim button As FavoritesConfig.FavoritesButtonRow = FavoritesConfig.DS.FavoritesButton.FindBybuttonID(Me.Name)
+        Dim button = FindRow()
 
         If button Is Nothing Then Exit Sub
         If String.IsNullOrWhiteSpace(button.fileName) Then Exit Sub
@@ -320,7 +322,7 @@ Public Class FavoritesButton
 
             'Check file location to see if its valid.
 
-            Dim button As FavoritesConfig.FavoritesButtonRow = FavoritesConfig.DS.FavoritesButton.FindBybuttonID(Me.Name)
+            Dim button = FindRow()
 
             If button IsNot Nothing Then
 
@@ -356,7 +358,7 @@ Public Class FavoritesButton
     ''' </summary>
     Private Sub cmsKeyEdit_Click()
 
-        Dim button As FavoritesConfig.FavoritesButtonRow = FavoritesConfig.DS.FavoritesButton.FindBybuttonID(Me.Name)
+        Dim button = FindRow()
 
         'Get information using the dialog box
         Using dlgButtonInfo As New dlgButtonEdit
@@ -430,7 +432,7 @@ Public Class FavoritesButton
 
         ClearProperties()
 
-        FavoritesConfig.DS.FavoritesButton.FindBybuttonID(Me.Name).Delete()
+        FindRow().Delete()
 
         DataChanged()
     End Sub
@@ -439,7 +441,7 @@ Public Class FavoritesButton
         'if IsEmpty return
         If IsEmpty Then Exit Sub
 
-        Dim nButton As FavoritesConfig.FavoritesButtonRow = FavoritesConfig.DS.FavoritesButton.FindBybuttonID(Me.Name)
+        Dim nButton = FindRow()
         If nButton Is Nothing Then Exit Sub
 
         ' MAButtonData must be serializable for the clipboard. Failures are swallowed, so Copy can
@@ -487,7 +489,7 @@ Public Class FavoritesButton
     '''<summary>Loads the button properties from the DB or clears them if the key is not in the DB</summary>
     Public Sub LoadProperties()
 
-        Dim button As FavoritesConfig.FavoritesButtonRow = FavoritesConfig.DS.FavoritesButton.FindBybuttonID(Me.Name)
+        Dim button = FindRow()
         Dim filename As String = ""
         Dim icon As String = ""
 
@@ -688,34 +690,22 @@ Public Class FavoritesButton
 
         ' Rows are keyed by the control's Name, so Name must be unique among buttons and stay the
         ' same between runs. Either path ends by reloading the display and saving.
-        Dim button As FavoritesConfig.FavoritesButtonRow = FavoritesConfig.DS.FavoritesButton.FindBybuttonID(Me.Name)
+        Dim button = FindRow()
 
         'If this is a New Key, add it to the DB
-        If button Is Nothing Then
-            FavoritesConfig.DS.FavoritesButton.AddFavoritesButtonRow(Me.Name, _
-                                                                    btnText, _
-                                                                    fileName, _
-                                                                    arguments, _
-                                                                    workingDirectory, _
-                                                                    iconFile, _
-                                                                    iconIndex, _
-                                                                    windowStyle, _
-                                                                    windowStyleEx, _
-                                                                    windowMoveDelay, _
-                                                                    runAsAdmin)
-            'Else, update the existing record
-        Else
-            button.buttonText = btnText
-            button.fileName = fileName
-            button.arguments = arguments
-            button.workingDirectory = workingDirectory
-            button.iconFile = iconFile
-            button.iconIndex = iconIndex
-            button.windowStyle = windowStyle
-            button.windowStyleEx = windowStyleEx
-            button.windowMoveDelay = windowMoveDelay
-            button.runAsAdmin = runAsAdmin
-        End If
+        If button Is Nothing Then button = AddRow()
+
+        'Set the record
+        button.buttonText = btnText
+        button.fileName = fileName
+        button.arguments = arguments
+        button.workingDirectory = workingDirectory
+        button.iconFile = iconFile
+        button.iconIndex = iconIndex
+        button.windowStyle = windowStyle
+        button.windowStyleEx = windowStyleEx
+        button.windowMoveDelay = windowMoveDelay
+        button.runAsAdmin = runAsAdmin
 
         'Visible change in button to match the program list
         LoadProperties()
@@ -741,7 +731,7 @@ Public Class FavoritesButton
 
         Try
             ' A missing row is ignored; the display has already been cleared.
-            FavoritesConfig.DS.FavoritesButton.FindBybuttonID(Me.Name).Delete()
+            FindRow().Delete()
         Catch ex As Exception
             'do nothing
         End Try
@@ -752,7 +742,7 @@ Public Class FavoritesButton
     '''<summary>Gets the Button data</summary>
     Public Function GetData() As MAButtonData
 
-        Dim button As FavoritesConfig.FavoritesButtonRow = FavoritesConfig.DS.FavoritesButton.FindBybuttonID(Me.Name)
+        Dim button = FindRow()
 
         ' Returns Nothing for an empty slot. SetData treats Nothing as a delete.
         If button Is Nothing Then Return Nothing
@@ -787,7 +777,7 @@ Public Class FavoritesButton
     End Sub
 
     'Replaces a Button with a new button
-    Private Sub SetData(button As MAButtonData, Optional askToReplace As Boolean = True)
+    Friend Sub SetData(button As MAButtonData, Optional askToReplace As Boolean = True)
 
         'User has to choose delete
         If IsNothing(button) Then
@@ -835,7 +825,7 @@ Public Class FavoritesButton
 
     '''<summary>Called when the Accessibility Feature Changes</summary>
     Public Sub AccessibilityFeatureChanged()
-        Dim button As FavoritesConfig.FavoritesButtonRow = FavoritesConfig.DS.FavoritesButton.FindBybuttonID(Me.Name)
+        Dim button = FindRow()
 
         ' Only empty slots are relabelled; stored buttons keep their own text.
         If button Is Nothing Then
@@ -859,12 +849,30 @@ Public Class FavoritesButton
         ' change is kept.
         Try
             'Save data to XML
-            FavoritesConfig.DS.Save()
+            SaveData()
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, Nothing)
 
         End Try
+    End Sub
+
+    '''<summary>The row that holds this key, or Nothing</summary>
+    Protected Overridable Function FindRow() As Object
+        Return FavoritesConfig.DS.FavoritesButton.FindBybuttonID(Me.Name)
+    End Function
+
+    '''<summary>Adds an empty row for this key and returns it</summary>
+    Protected Overridable Function AddRow() As Object
+        Dim row As FavoritesConfig.FavoritesButtonRow = FavoritesConfig.DS.FavoritesButton.NewFavoritesButtonRow()
+        row.buttonID = Me.Name
+        FavoritesConfig.DS.FavoritesButton.AddFavoritesButtonRow(row)
+        Return row
+    End Function
+
+    '''<summary>Writes the data set that holds the row</summary>
+    Protected Overridable Sub SaveData()
+        FavoritesConfig.DS.Save()
     End Sub
 
 #End Region
@@ -917,7 +925,7 @@ Public Class FavoritesButton
     Public Sub LaunchFile()
 
         Dim Run As Boolean = True
-        Dim Button As FavoritesConfig.FavoritesButtonRow = FavoritesConfig.DS.FavoritesButton.FindBybuttonID(Me.Name)
+        Dim Button = FindRow()
         If button Is Nothing Then Exit Sub
 
         Dim MainForm As frmMain = CType(ParentForm, frmMain)
@@ -1141,7 +1149,7 @@ Public Class FavoritesButton
     '''<summary>Refreshes the Icon Button Image</summary>
     Public Sub RefreshIcon()
 
-        Dim button As FavoritesConfig.FavoritesButtonRow = FavoritesConfig.DS.FavoritesButton.FindBybuttonID(Me.Name)
+        Dim button = FindRow()
 
         Dim filename As String = ""
         Dim icon As String = ""

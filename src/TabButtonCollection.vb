@@ -17,7 +17,7 @@ Friend Class TabButtonCollection
     End Sub 'end New _______________________________________
 
     Public Function FindButtonListByTab(ByVal tabname As String) As List(Of btnMA)
-        For Each tab In TabButtonList
+        For Each tab As TabButton In TabButtonList
             ' Culture-sensitive and case-sensitive comparison. The first tab with that name wins,
             ' and Nothing is returned if none match.
             If 0 = String.Compare(tab.TabName, tabname) Then

@@ -1,0 +1,11 @@
+#!/bin/sh
+# Builds the program and its tests, builds the Windows stand-ins beside them, and runs the tests
+# under Mono (under Xvfb when there is no display).
+set -e
+cd "$(dirname "$0")/.."
+dotnet build tests/MadAppLauncher.Tests.vbproj -nologo -v q
+stubs/host.sh tests/bin/Debug/net48
+runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
+export MONO_IOMAP=all
+if [ -n "$DISPLAY" ]; then x=""; else x="xvfb-run -a -s -nolisten\ tcp"; fi
+exec timeout 900 $x mono "$runner" tests/bin/Debug/net48/MadAppLauncher.Tests.dll -noshadow "$@"

@@ -472,7 +472,7 @@ Public Class FavoritesButton
             'User selected a FileDrop from Copy context menu
         ElseIf Clipboard.ContainsFileDropList() Then
 
-            Dim nFileList As String() = CType(Clipboard.GetData(DataFormats.FileDrop), String())
+            Dim nFileList As String() = Clipboard.GetFileDropList().Cast(Of String).ToArray()
 
             ' Only the first copied file is used.
             SetData(nFileList(0))

@@ -42,7 +42,8 @@ Partial Class dlgButtonEdit
         Me.tlpFields.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.AutoSize))
         Me.tlpFields.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
         Me.tlpFields.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.AutoSize))
-        Me.tlpFields.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.tlpFields.AutoSize = True
+        Me.tlpFields.Dock = System.Windows.Forms.DockStyle.Top
         Me.tlpFields.Name = "tlpFields"
         Me.tlpFields.Padding = New System.Windows.Forms.Padding(6)
         Me.tlpFields.RowCount = 10
@@ -51,7 +52,7 @@ Partial Class dlgButtonEdit
         For i As Integer = 0 To 9
             Me.tlpFields.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.AutoSize))
             Me.tlpFields.Controls.Add(New System.Windows.Forms.Label() With {.Text = labels(i), .AutoSize = True, .Anchor = System.Windows.Forms.AnchorStyles.Left}, 0, i)
-            fields(i).Dock = System.Windows.Forms.DockStyle.Fill
+            If i < 9 Then fields(i).Dock = System.Windows.Forms.DockStyle.Fill
             Me.tlpFields.Controls.Add(fields(i), 1, i)
         Next
         Me.tlpFields.Controls.Add(Me.btnBrowse, 2, 1)
@@ -95,6 +96,7 @@ Partial Class dlgButtonEdit
         '
         'OK_Button
         '
+        Me.OK_Button.Anchor = System.Windows.Forms.AnchorStyles.Right
         Me.OK_Button.Name = "OK_Button"
         Me.OK_Button.Text = "确定"
         '
@@ -110,7 +112,7 @@ Partial Class dlgButtonEdit
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.CancelButton = Me.Cancel_Button
-        Me.ClientSize = New System.Drawing.Size(480, 340)
+        Me.ClientSize = New System.Drawing.Size(480, 300)
         Me.Controls.Add(Me.tlpFields)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False

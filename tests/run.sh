@@ -6,6 +6,6 @@ cd "$(dirname "$0")/.."
 dotnet build tests/MadAppLauncher.Tests.vbproj -nologo -v q
 stubs/host.sh tests/bin/Debug/net48
 runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
-export MONO_IOMAP=all
-if [ -n "$DISPLAY" ]; then x=""; else x="xvfb-run -a -s -nolisten\ tcp"; fi
+export MONO_IOMAP=all XDG_DATA_HOME="$(mktemp -d)" XDG_CONFIG_HOME="$(mktemp -d)"
+if [ -n "$DISPLAY" ]; then x=""; else x="xvfb-run -a"; fi
 exec timeout 900 $x mono "$runner" tests/bin/Debug/net48/MadAppLauncher.Tests.dll -noshadow "$@"

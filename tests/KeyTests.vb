@@ -1,0 +1,221 @@
+''' <summary>Launching, assigning and editing keys of both kinds (jobs 2, 3 and 4).</summary>
+Public Class KeyTests
+    Inherits Ui
+
+    Private Function StartWith(ParamArray keys()() As String) As frmMain
+        Settings.lastOpenFile = WriteMal("keys.mal", keys)
+        Return Start()
+    End Function
+
+    Private Shared Sub Drop(target As FavoritesButton, data As DataObject, Optional effect As DragDropEffects = DragDropEffects.Copy)
+        Call_(target, "btnKey_DragDrop", target.btnKey, New DragEventArgs(data, 0, 0, 0, DragDropEffects.All, effect))
+    End Sub
+
+    <Fact>
+    Public Sub ClickingAKeyRunsItsProgramWithArgumentsInItsStartFolder()
+        Dim program As String = Script("run.sh")
+        StartWith({"tbp0", "btnMAQ", "Run", program, "one two", Dir})
+
+        Key(0, "btnMAQ").btnKey.PerformClick()
+
+        Assert.Equal("one two @ " & Dir, WaitForFile(program & ".log"))
+    End Sub
+
+    <Fact>
+    Public Sub DroppedFileBecomesAKeyAndIsSavedWithAutosave()
+        StartWith({"tbp0", "btnMAQ", "Run", "/bin/true", "", ""})
+        Dim program As String = Script("tool.sh")
+
+        Drop(Key(2, "btnMAD"), New DataObject(DataFormats.FileDrop, New String() {program}))
+
+        Assert.Equal("tool", Key(2, "btnMAD").ButtonText)
+        Dim saved As New MAConfig()
+        saved.ReadXml(Settings.lastOpenFile)
+        Dim row As MAConfig.MAButtonRow = saved.MAButton.FindBytabIDbuttonID("tbp2", "btnMAD")
+        Assert.Equal(program, row.fileName)
+        Assert.Equal(Dir, row.workingDirectory)
+        Assert.NotNull(saved.MATab.FindBytabID("tbp2"))
+    End Sub
+
+    <Fact>
+    Public Sub WithoutAutosaveAChangeStaysInMemoryUntilSaved()
+        Settings.mnuSettingsOptionschkAutosavefile = False
+        StartWith({"tbp0", "btnMAQ", "Run", "/bin/true", "", ""})
+        Dim before As String = IO.File.ReadAllText(Settings.lastOpenFile)
+
+        Drop(Key(0, "btnMAW"), New DataObject(DataFormats.FileDrop, New String() {Script("tool.sh")}))
+
+        Assert.Equal(before, IO.File.ReadAllText(Settings.lastOpenFile))
+        Assert.NotNull(MAConfig.DS.MAButton.FindBytabIDbuttonID("tbp0", "btnMAW"))
+    End Sub
+
+    <Fact>
+    Public Sub DraggingAKeyOntoAnotherSwapsThemAndCopiesWithCtrl()
+        StartWith({"tbp0", "btnMAQ", "First", "/bin/true", "", ""}, {"tbp0", "btnMAW", "Second", "/bin/false", "", ""})
+
+        Drop(Key(0, "btnMAW"), New DataObject(Key(0, "btnMAQ")), DragDropEffects.Move)
+        Assert.Equal("Second", Key(0, "btnMAQ").ButtonText)
+        Assert.Equal("First", Key(0, "btnMAW").ButtonText)
+
+        Dim ctrl As New DragEventArgs(New DataObject(Key(0, "btnMAQ")), 8, 0, 0, DragDropEffects.All, DragDropEffects.None)
+        Call_(Key(0, "btnMAE"), "btnKey_DragEnter", Key(0, "btnMAE").btnKey, ctrl)
+        Assert.Equal(DragDropEffects.Copy, ctrl.Effect)
+        Drop(Key(0, "btnMAE"), New DataObject(Key(0, "btnMAQ")))
+        Assert.Equal("Second", Key(0, "btnMAE").ButtonText)
+        Assert.Equal("Second", Key(0, "btnMAQ").ButtonText)
+    End Sub
+
+    <Fact>
+    Public Sub AKeyDraggedOntoAFavouriteIsCopiedAndSavedInFavoritesConfig()
+        StartWith({"tbp0", "btnMAQ", "First", "/bin/true", "", ""})
+        Dim favourite As FavoritesButton = Main.FavoritesBar1.FavoritesButtonF2
+
+        Drop(favourite, New DataObject(Key(0, "btnMAQ")))
+
+        Assert.Equal("First", favourite.ButtonText)
+        Assert.Equal("First", Key(0, "btnMAQ").ButtonText)
+        Dim saved As New FavoritesConfig()
+        saved.ReadXml(FavoritesConfig.DS.ConfigFile)
+        Assert.Equal("/bin/true", saved.FavoritesButton.FindBybuttonID("FavoritesButtonF2").fileName)
+    End Sub
+
+    <Fact>
+    Public Sub AltEnterEditsTheKeyThroughTheDialog()
+        StartWith({"tbp0", "btnMAQ", "Old", "/bin/true", "", ""})
+        OnNextDialog(Sub(f)
+                         Dim dialog As dlgButtonEdit = CType(f, dlgButtonEdit)
+                         Assert.Equal("Old", dialog.txtName.Text)
+                         dialog.txtName.Text = "New"
+                         dialog.txtArguments.Text = "-x"
+                         dialog.cboWindowstyle.SelectedIndex = ProcessWindowStyle.Maximized
+                         dialog.WindowStyleEx = WS_STYLEEX.TopRight
+                         dialog.cboRunasadmin.Checked = True
+                         dialog.OK_Button.PerformClick()
+                     End Sub)
+
+        Call_(Key(0, "btnMAQ"), "btnKey_KeyDown", Nothing, New KeyEventArgs(Keys.Enter Or Keys.Alt))
+
+        Dim row As MAConfig.MAButtonRow = MAConfig.DS.MAButton.FindBytabIDbuttonID("tbp0", "btnMAQ")
+        Assert.Equal("New", Key(0, "btnMAQ").ButtonText)
+        Assert.Equal("-x", row.arguments)
+        Assert.Equal(ProcessWindowStyle.Maximized, CType(row.windowStyle, ProcessWindowStyle))
+        Assert.Equal(WS_STYLEEX.TopRight, CType(row.windowStyleEx, WS_STYLEEX))
+        Assert.True(row.runAsAdmin)
+    End Sub
+
+    <Fact>
+    Public Sub EditDialogKeepsItsFieldsWhenTheDelayIsNotANumber()
+        StartWith({"tbp0", "btnMAQ", "Old", "/bin/true", "", ""})
+        Dim message As Func(Of String) = Nothing
+        OnNextDialog(Sub(f)
+                         Dim dialog As dlgButtonEdit = CType(f, dlgButtonEdit)
+                         dialog.txtName.Text = "New"
+                         dialog.txtWindowmovedelay.Text = "soon"
+                         message = AnswerMessage(DialogResult.OK)
+                         dialog.OK_Button.PerformClick()
+                         Assert.True(dialog.Visible)
+                         dialog.Cancel_Button.PerformClick()
+                     End Sub)
+
+        Key(0, "btnMAQ").cmsKeyEdit.PerformClick()
+
+        Assert.Contains("窗口移动延迟", message())
+        Assert.Equal("Old", Key(0, "btnMAQ").ButtonText)
+    End Sub
+
+    <Fact>
+    Public Sub DeleteKeyAsksFirstAndDeletesOnlyOnYes()
+        StartWith({"tbp0", "btnMAQ", "Doomed", "/bin/true", "", ""})
+        Dim deleteKey As New KeyEventArgs(Keys.Delete)
+
+        AnswerMessage(DialogResult.No)
+        Call_(Key(0, "btnMAQ"), "btnKey_KeyDown", Nothing, deleteKey)
+        Assert.Equal("Doomed", Key(0, "btnMAQ").ButtonText)
+
+        Dim question As Func(Of String) = AnswerMessage(DialogResult.Yes)
+        Call_(Key(0, "btnMAQ"), "btnKey_KeyDown", Nothing, deleteKey)
+        Assert.Contains("Doomed", question())
+        Assert.Equal("", Key(0, "btnMAQ").ButtonText)
+        Assert.Null(MAConfig.DS.MAButton.FindBytabIDbuttonID("tbp0", "btnMAQ"))
+    End Sub
+
+    <Fact>
+    Public Sub CutCopyAndPasteGoThroughTheClipboard()
+        StartWith({"tbp0", "btnMAQ", "Moved", "/bin/true", "-a", ""})
+
+        Key(0, "btnMAQ").cmsKeyCopy.PerformClick()
+        Key(1, "btnMAP").cmsKeyPaste.PerformClick()
+        Assert.Equal("Moved", Key(1, "btnMAP").ButtonText)
+        Assert.Equal("-a", Key(1, "btnMAP").GetData.arguments)
+
+        Key(0, "btnMAQ").cmsKeyCut.PerformClick()
+        Assert.Null(Key(0, "btnMAQ").GetData)
+        Main.FavoritesBar1.FavoritesButtonF1.cmsKeyPaste.PerformClick()
+        Assert.Equal("Moved", Main.FavoritesBar1.FavoritesButtonF1.ButtonText)
+
+        Clipboard.SetFileDropList(New Specialized.StringCollection From {Script("copied.sh")})
+        Key(0, "btnMAW").cmsKeyPaste.PerformClick()
+        Assert.Equal("copied", Key(0, "btnMAW").ButtonText)
+    End Sub
+
+    <Fact>
+    Public Sub PressingAKeyLaunchesTheKeyOfTheCurrentTabAndFKeysTheFavourites()
+        Dim program As String = Script("run.sh")
+        StartWith({"tbp1", "btnMASemicolon", "Semi", program, "semicolon", Dir})
+        Main.tbcMain.SelectedIndex = 1
+        Drop(Main.FavoritesBar1.FavoritesButtonF3, New DataObject(DataFormats.FileDrop, New String() {program}))
+
+        Call_(Main, "frmMain_KeyDown", Main, New KeyEventArgs(Keys.OemSemicolon))
+        Assert.Equal("semicolon @ " & Dir, WaitForFile(program & ".log"))
+
+        Call_(Main, "frmMain_KeyDown", Main, New KeyEventArgs(Keys.F3))
+        Pump(500)
+        Assert.Equal(2, IO.File.ReadAllLines(program & ".log").Length)
+    End Sub
+
+    <Fact>
+    Public Sub WithPressTwiceTheFirstPressOnlySelectsTheKey()
+        Settings.mnuSettingsOptionschkGeneralDoublekeypress = True
+        Dim program As String = Script("run.sh")
+        StartWith({"tbp0", "btnMAZ", "Zed", program, "z", Dir})
+
+        Call_(Main, "frmMain_KeyDown", Main, New KeyEventArgs(Keys.Z))
+        Pump(500)
+        Assert.False(IO.File.Exists(program & ".log"))
+
+        Call_(Main, "frmMain_KeyDown", Main, New KeyEventArgs(Keys.Z))
+        Assert.Equal("z @ " & Dir, WaitForFile(program & ".log"))
+    End Sub
+
+    <Fact>
+    Public Sub LongTextIsTrimmedToTheMaximumAndShownWhole()
+        Settings.txtMaximumbuttontextdisplayed = 7
+        StartWith({"tbp0", "btnMAQ", "Notepad Plus", "/bin/true", "", ""}, {"tbp0", "btnMAW", "Exactly", "/bin/true", "", ""})
+
+        Assert.Equal("Notepad...", Key(0, "btnMAQ").ButtonText)
+        Assert.Equal("Exactly", Key(0, "btnMAW").ButtonText)
+    End Sub
+
+    <Theory>
+    <InlineData(WS_STYLEEX.Left, 0, 0, 500, 400)>
+    <InlineData(WS_STYLEEX.BottomRight, 500, 200, 500, 200)>
+    <InlineData(WS_STYLEEX.Normal, 0, 0, 1000, 400)>
+    Public Sub PlacementSplitsTheWorkingArea(place As WS_STYLEEX, x As Integer, y As Integer, w As Integer, h As Integer)
+        Dim area As Rectangle = Screen.PrimaryScreen.WorkingArea
+        Dim rect As Rectangle = Call_(New FavoritesButton(), "GetWindowStyleExRect", place)
+
+        Assert.Equal(New Rectangle(x * area.Width \ 1000, y * area.Height \ 400, w * area.Width \ 1000, h * area.Height \ 400), rect)
+    End Sub
+
+    <Fact>
+    Public Sub TokensAreReplacedFromTheClipboard()
+        Dim program As String = Script("run.sh")
+        StartWith({"tbp0", "btnMAQ", "Echo", program, "[<text>] <file>", Dir})
+
+        Clipboard.SetText("hello")
+        Key(0, "btnMAQ").btnKey.PerformClick()
+
+        Assert.Equal("[hello] @ " & Dir, WaitForFile(program & ".log"))
+    End Sub
+
+End Class

@@ -7,5 +7,6 @@ out=src/bin/Debug/net48
 dotnet build src/MadAppLauncher.vbproj -nologo -v q
 stubs/host.sh "$out"
 export MONO_IOMAP=all
-if [ -n "$DISPLAY" ]; then x=""; else x="xvfb-run -a"; fi
-exec $x mono "$out/MadAppLauncher.exe" "$@"
+set -- mono "$out/MadAppLauncher.exe" "$@"
+[ -n "$DISPLAY" ] || set -- xvfb-run -a -s "-screen 0 1280x1024x24" "$@"
+exec "$@"

@@ -20,7 +20,7 @@ Public MustInherit Class Ui
         Directory.CreateDirectory(Dir)
         MAConfig.DS.ConfigFile = ""
         FavoritesConfig.DS.FavoritesButton.Clear()
-        IO.File.Delete(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), Application.ProductName, "favorites.config"))
+        IO.File.Delete(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "MadAppLauncher", "favorites.config"))
     End Sub
 
     ''' <summary>Opens the main window and lets its start finish.</summary>

@@ -7,5 +7,6 @@ dotnet build tests/MadAppLauncher.Tests.vbproj -nologo -v q
 stubs/host.sh tests/bin/Debug/net48
 runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 export MONO_IOMAP=all XDG_DATA_HOME="$(mktemp -d)" XDG_CONFIG_HOME="$(mktemp -d)"
-if [ -n "$DISPLAY" ]; then x=""; else x="xvfb-run -a"; fi
-exec timeout 900 $x mono "$runner" tests/bin/Debug/net48/MadAppLauncher.Tests.dll -noshadow "$@"
+set -- mono "$runner" tests/bin/Debug/net48/MadAppLauncher.Tests.dll -noshadow "$@"
+[ -n "$DISPLAY" ] || set -- xvfb-run -a -s "-screen 0 1280x1024x24" "$@"
+exec timeout 900 "$@"

@@ -172,10 +172,9 @@ Public Class FavoritesButton
                 Dim nShortcut As IWshRuntimeLibrary.IWshShortcut
                 Dim nShell As IWshRuntimeLibrary.IWshShell_Class
 
-                ' Creates the shell object from its class ID and casts it to IWshShell_Class to
+                ' Creates the shell object from its ProgID and casts it to IWshShell_Class to
                 ' read the shortcut.
-                Dim nType As Type = Type.GetTypeFromCLSID(New Guid("F935DC22-1CF0-11D0-ADB9-00C04FD58A0B"))
-                nShell = CType(Activator.CreateInstance(nType), IWshRuntimeLibrary.IWshShell_Class)
+                nShell = CreateObject("WScript.Shell")
                 nShortcut = CType(nShell.CreateShortcut(nFile), IWshRuntimeLibrary.IWshShortcut)
 
                 Dim result As String = Environment.ExpandEnvironmentVariables(nShortcut.TargetPath)
@@ -590,8 +589,7 @@ Public Class FavoritesButton
             Dim nShortcut As IWshRuntimeLibrary.IWshShortcut
             Dim nShell As IWshRuntimeLibrary.IWshShell_Class
 
-            Dim nType As Type = Type.GetTypeFromCLSID(New Guid("F935DC22-1CF0-11D0-ADB9-00C04FD58A0B"))
-            nShell = CType(Activator.CreateInstance(nType), IWshRuntimeLibrary.IWshShell_Class)
+            nShell = CreateObject("WScript.Shell")
             nShortcut = CType(nShell.CreateShortcut(filename), IWshRuntimeLibrary.IWshShortcut)
 
             ' IconLocation has the form "file,index". For example, "C:\x\app.exe,3" gives the file

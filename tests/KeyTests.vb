@@ -90,6 +90,7 @@ Public Class KeyTests
                          dialog.cboWindowstyle.SelectedIndex = ProcessWindowStyle.Maximized
                          dialog.WindowStyleEx = WS_STYLEEX.TopRight
                          dialog.cboRunasadmin.Checked = True
+                         dialog.btnChangeIcon.PerformClick()
                          dialog.OK_Button.PerformClick()
                      End Sub)
 
@@ -101,6 +102,7 @@ Public Class KeyTests
         Assert.Equal(ProcessWindowStyle.Maximized, CType(row.windowStyle, ProcessWindowStyle))
         Assert.Equal(WS_STYLEEX.TopRight, CType(row.windowStyleEx, WS_STYLEEX))
         Assert.True(row.runAsAdmin)
+        Assert.Equal("/bin/true", row.iconFile)
     End Sub
 
     <Fact>

@@ -32,6 +32,7 @@ Public Class frmMain
         Size = My.Settings.frmMain_Size
         scMain.SplitterDistance = My.Settings.splitterDistance1
 
+        tabButtons = New TabButtonCollection(tbcMain)
         mnuViewAlwaysontop.Checked = My.Settings.mnuViewAlwaysontop
         mnuViewAlwayscenteronscreen.Checked = My.Settings.mnuViewAlwayscenteronscreen
         mnuViewAccessibilityFeature.Checked = My.Settings.mnuViewAccessibilityFeature
@@ -39,7 +40,6 @@ Public Class frmMain
         mnuViewShowTabNumbers.Checked = My.Settings.mnuViewShowTabNumbers
         mnuViewHideEmptyTabButtons.Checked = My.Settings.mnuViewHideEmptyTabButtons
 
-        tabButtons = New TabButtonCollection(tbcMain)
         OpenStartFile(My.Application.CommandLineArgs)
 
         Dim tab As TabPage = tbcMain.TabPages(My.Settings.tbcMainSelectedtab)
@@ -365,7 +365,6 @@ Public Class frmMain
     Private Sub mnuViewAccessibilityFeature_CheckedChanged(sender As Object, e As EventArgs) Handles mnuViewAccessibilityFeature.CheckedChanged
         My.Settings.mnuViewAccessibilityFeature = mnuViewAccessibilityFeature.Checked
         FavoritesBar1.AccessibilityFeatureChanged()
-        If tabButtons Is Nothing Then Exit Sub
         For Each key As btnMA In AllKeys()
             key.AccessibilityFeatureChanged()
         Next
@@ -383,7 +382,7 @@ Public Class frmMain
 
     Private Sub mnuViewHideEmptyTabButtons_CheckedChanged(sender As Object, e As EventArgs) Handles mnuViewHideEmptyTabButtons.CheckedChanged
         My.Settings.mnuViewHideEmptyTabButtons = mnuViewHideEmptyTabButtons.Checked
-        If tabButtons IsNot Nothing Then HideEmptyKeys()
+        HideEmptyKeys()
     End Sub
 
     Private Sub mnuViewRefreshIcons_Click(sender As Object, e As EventArgs) Handles mnuViewRefreshIcons.Click

@@ -159,6 +159,11 @@ Public Class frmMain
         End If
     End Sub
 
+    'As on Windows, a menu opens by its letter only with Alt; a plain letter launches its key
+    Protected Overrides Function ProcessMnemonic(charCode As Char) As Boolean
+        Return ModifierKeys.HasFlag(Keys.Alt) AndAlso MyBase.ProcessMnemonic(charCode)
+    End Function
+
 #End Region
 
 #Region "Keys and tabs"

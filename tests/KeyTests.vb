@@ -176,6 +176,18 @@ Public Class KeyTests
     End Sub
 
     <Fact>
+    Public Sub APlainLetterOpensNoMenuWithThatMnemonic()
+        StartWith({"tbp0", "btnMAS", "Run", "/bin/true", "", ""})
+        Dim button As Button = Key(0, "btnMAS").btnKey
+        Dim wmChar As Message = Message.Create(button.Handle, &H102, New IntPtr(AscW("s"c)), IntPtr.Zero)
+
+        button.PreProcessMessage(wmChar)
+        Pump()
+
+        Assert.False(Main.mnuSettings.DropDown.Visible)
+    End Sub
+
+    <Fact>
     Public Sub WithPressTwiceTheFirstPressOnlySelectsTheKey()
         Settings.mnuSettingsOptionschkGeneralDoublekeypress = True
         Dim program As String = Script("run.sh")

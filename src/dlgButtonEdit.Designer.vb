@@ -98,6 +98,7 @@ Partial Class dlgButtonEdit
         '
         Me.OK_Button.Anchor = System.Windows.Forms.AnchorStyles.Right
         Me.OK_Button.Name = "OK_Button"
+        Me.OK_Button.MinimumSize = New System.Drawing.Size(75, 23)
         Me.OK_Button.Text = "确定"
         '
         'Cancel_Button

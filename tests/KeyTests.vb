@@ -85,6 +85,7 @@ Public Class KeyTests
         OnNextDialog(Sub(f)
                          Dim dialog As dlgButtonEdit = CType(f, dlgButtonEdit)
                          Assert.Equal("Old", dialog.txtName.Text)
+                         Assert.Equal(dialog.Cancel_Button.Size, dialog.OK_Button.Size)
                          dialog.txtName.Text = "New"
                          dialog.txtArguments.Text = "-x"
                          dialog.cboWindowstyle.SelectedIndex = ProcessWindowStyle.Maximized

@@ -469,7 +469,7 @@ Public Class FavoritesButton
             SetData(nClipboardData)
 
             'User selected a FileDrop from Copy context menu
-        ElseIf Clipboard.ContainsFileDropList() Then
+        ElseIf Clipboard.ContainsFileDropList() AndAlso Clipboard.GetFileDropList() IsNot Nothing Then
 
             Dim nFileList As String() = Clipboard.GetFileDropList().Cast(Of String).ToArray()
 

@@ -146,7 +146,11 @@ Public Class KeyTests
     Public Sub CutCopyAndPasteGoThroughTheClipboard()
         StartWith({"tbp0", "btnMAQ", "Moved", "/bin/true", "-a", ""})
 
-        Key(0, "btnMAQ").cmsKeyCopy.PerformClick()
+        OfferUriListAsAnotherProgram("file://" & Script("other.sh"))
+        Key(0, "btnMAE").cmsKeyPaste.PerformClick()
+        Assert.Equal("", Key(0, "btnMAE").ButtonText)
+
+        Key(0, "btnMAQ").cmsKeyCopy.PerformClick() ' takes the clipboard back from the other program
         Key(1, "btnMAP").cmsKeyPaste.PerformClick()
         Assert.Equal("Moved", Key(1, "btnMAP").ButtonText)
         Assert.Equal("-a", Key(1, "btnMAP").GetData.arguments)
@@ -159,6 +163,49 @@ Public Class KeyTests
         Clipboard.SetFileDropList(New Specialized.StringCollection From {Script("copied.sh")})
         Key(0, "btnMAW").cmsKeyPaste.PerformClick()
         Assert.Equal("copied", Key(0, "btnMAW").ButtonText)
+    End Sub
+
+    Private Declare Function XOpenDisplay Lib "libX11.so.6" (name As IntPtr) As IntPtr
+    Private Declare Function XDefaultRootWindow Lib "libX11.so.6" (display As IntPtr) As IntPtr
+    Private Declare Function XCreateSimpleWindow Lib "libX11.so.6" (display As IntPtr, parent As IntPtr, x As Integer, y As Integer, width As Integer, height As Integer, border As Integer, borderColour As IntPtr, background As IntPtr) As IntPtr
+    Private Declare Function XInternAtom Lib "libX11.so.6" (display As IntPtr, name As String, onlyIfExists As Boolean) As Long
+    Private Declare Function XSetSelectionOwner Lib "libX11.so.6" (display As IntPtr, selection As Long, owner As IntPtr, time As IntPtr) As Integer
+    Private Declare Function XPending Lib "libX11.so.6" (display As IntPtr) As Integer
+    Private Declare Function XNextEvent Lib "libX11.so.6" (display As IntPtr, xEvent As Long()) As Integer
+    Private Declare Function XChangeProperty Lib "libX11.so.6" (display As IntPtr, window As Long, [property] As Long, type As Long, format As Integer, mode As Integer, data As Byte(), count As Integer) As Integer
+    Private Declare Function XSendEvent Lib "libX11.so.6" (display As IntPtr, window As Long, propagate As Boolean, mask As IntPtr, xEvent As Long()) As Integer
+    Private Declare Function XFlush Lib "libX11.so.6" (display As IntPtr) As Integer
+
+    ''' <summary>Takes the X clipboard as xclip does with a copied file's URI (text/uri-list): every
+    ''' format asked for is answered with the URI, until another program takes the clipboard; only
+    ''' the formats of serialized .NET objects, which no other program can give, are refused.</summary>
+    Private Shared Sub OfferUriListAsAnotherProgram(uri As String)
+        Dim display As IntPtr = XOpenDisplay(IntPtr.Zero)
+        XSetSelectionOwner(display, XInternAtom(display, "CLIPBOARD", False), XCreateSimpleWindow(display, XDefaultRootWindow(display), 0, 0, 1, 1, 0, IntPtr.Zero, IntPtr.Zero), IntPtr.Zero)
+        XFlush(display)
+        Dim bytes As Byte() = Text.Encoding.UTF8.GetBytes(uri & vbCrLf)
+        Dim dotNetObjects As Long() = {XInternAtom(display, "System.String", False), XInternAtom(display, "WindowsForms10PersistentObject", False), XInternAtom(display, "MAButtonData", False)}
+        Dim owner As New Threading.Thread(
+            Sub()
+                Dim request(23) As Long
+                Do
+                    Do While XPending(display) = 0 ' waits in managed code, which an unload can stop
+                        Threading.Thread.Sleep(10)
+                    Loop
+                    XNextEvent(display, request)
+                    If (request(0) And &H7F) <> 30 Then Continue Do ' SelectionRequest
+                    ' The data goes into the requestor's property, then a SelectionNotify tells it so.
+                    Dim reply(23) As Long
+                    reply(0) = 31 : reply(2) = 1 : reply(4) = request(5) : reply(5) = request(6) : reply(6) = request(7) : reply(8) = request(9)
+                    If Not dotNetObjects.Contains(request(7)) Then
+                        XChangeProperty(display, request(5), request(8), request(7), 8, 0, bytes, bytes.Length)
+                        reply(7) = request(8)
+                    End If
+                    XSendEvent(display, request(5), False, IntPtr.Zero, reply)
+                    XFlush(display)
+                Loop Until (request(0) And &H7F) = 29 ' SelectionClear
+            End Sub) With {.IsBackground = True}
+        owner.Start()
     End Sub
 
     <Fact>

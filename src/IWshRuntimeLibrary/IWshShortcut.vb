@@ -9,6 +9,7 @@ Namespace Global.IWshRuntimeLibrary
 ''' </summary>
 <ComImport()>
 <Guid("F935DC23-1CF0-11D0-ADB9-00C04FD58A0B")>
+<InterfaceType(ComInterfaceType.InterfaceIsIDispatch)>
 Public Interface IWshShortcut
 
     <DispId(0)>

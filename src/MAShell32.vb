@@ -59,6 +59,7 @@ Public Class MAShell32
         Catch ex As Exception
 
         End Try
+        DestroyIcon(hIcon)
 
         Return bmp
     End Function

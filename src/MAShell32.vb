@@ -88,12 +88,14 @@ Public Class MAShell32
                     'Wowを無効にする事で、System32からWowファイルが取り出せる
                     bRet = DisableFsRedirection(oldValue)
 
-                    icon = System.Drawing.Icon.ExtractAssociatedIcon(fileName).ToBitmap
-
-                    ' Redirection is restored only when turning it off succeeded.
-                    If bRet = True Then
-                        RevertFsRedirection(oldValue)
-                    End If
+                    Try
+                        icon = System.Drawing.Icon.ExtractAssociatedIcon(fileName).ToBitmap
+                    Finally
+                        ' Redirection is restored only when turning it off succeeded.
+                        If bRet = True Then
+                            RevertFsRedirection(oldValue)
+                        End If
+                    End Try
                 ElseIf FileUtils.Path.IsUNC(fileName) Then
                     Dim tmpFile As FileStream = Nothing
                     Try
@@ -108,8 +110,9 @@ Public Class MAShell32
 
                         Else
                             ' Other types on a share get their icon from an empty local file of
-                            ' the same name in the temp folder, so the icon follows the extension.
-                            Dim tmpFilePath As String = Path.Combine(Path.GetTempPath, Path.GetFileName(fileName))
+                            ' a new name with the same extension in the temp folder, so the icon
+                            ' follows the extension.
+                            Dim tmpFilePath As String = Path.Combine(Path.GetTempPath, Path.GetRandomFileName & Path.GetExtension(fileName))
 
                             tmpFile = File.Create(tmpFilePath)
 
@@ -129,7 +132,9 @@ Public Class MAShell32
                     End Try
 
                 Else
-                    icon = System.Drawing.Icon.ExtractAssociatedIcon(fileName).ToBitmap
+                    Using fileIcon As System.Drawing.Icon = System.Drawing.Icon.ExtractAssociatedIcon(fileName)
+                        icon = fileIcon.ToBitmap
+                    End Using
                 End If
 
             ElseIf FileUtils.DirectoryExists(fileName) Then

@@ -158,17 +158,19 @@ Public Class MTabControl
         rect.X += lineWidth
 
         Dim brush As SolidBrush = Nothing
+        Dim pen As New Pen(BorderColor)
         If selected Then
             brush = New SolidBrush(TabColor)
             g.FillRectangle(brush, rect)
-            g.DrawRectangle(New Pen(BorderColor), rect)
+            g.DrawRectangle(pen, rect)
         Else
             brush = New SolidBrush(InactiveTabColor)
             ' Inactive tabs start 2 pixels lower, so the selected tab looks raised.
             g.FillRectangle(brush, New Rectangle(rect.X, rect.Y + 2, rect.Width, rect.Height - 2))
-            g.DrawRectangle(New Pen(BorderColor), New Rectangle(rect.X, rect.Y + 2, rect.Width, rect.Height - 2))
+            g.DrawRectangle(pen, New Rectangle(rect.X, rect.Y + 2, rect.Width, rect.Height - 2))
         End If
         brush.Dispose()
+        pen.Dispose()
 
         Try
             ' The selected page is given the tab color so the page and its header match; errors

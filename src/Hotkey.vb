@@ -83,11 +83,11 @@ Class Hotkey
 #Region "Public functions"
 
     <DllImport("user32.dll")>
-    Public Shared Function RegisterHotKey(frmHandle As IntPtr, frmHashCode As Integer, modifier As Integer, key As Integer) As Boolean
+    Public Shared Function RegisterHotKey(frmHandle As IntPtr, id As Integer, modifier As Integer, key As Integer) As Boolean
     End Function
 
     <DllImport("user32.dll")>
-    Public Shared Function UnregisterHotKey(frmHandle As IntPtr, frmHashCode As Integer) As Boolean
+    Public Shared Function UnregisterHotKey(frmHandle As IntPtr, id As Integer) As Boolean
     End Function
 
     Public Sub New()
@@ -281,14 +281,14 @@ Class Hotkey
     End Function
 
     ''' <summary>
-    ''' frmHashCode is the hotkey id. Returns False when the combination is already taken.
+    ''' Returns False when the combination is already taken.
     ''' </summary>
-    Public Function AddHotKey(frm As Form, frmHashCode As Integer, modifier As Integer, key As Integer) As Boolean
-        Return RegisterHotKey(frm.Handle, frmHashCode, modifier, key)
+    Public Function AddHotKey(frm As Form, id As Integer, modifier As Integer, key As Integer) As Boolean
+        Return RegisterHotKey(frm.Handle, id, modifier, key)
     End Function
 
-    Public Function RemoveHotKey(frm As Form, frmHashCode As Integer) As Boolean
-        Return UnregisterHotKey(frm.Handle, frmHashCode)
+    Public Function RemoveHotKey(frm As Form, id As Integer) As Boolean
+        Return UnregisterHotKey(frm.Handle, id)
     End Function
 
 #End Region

@@ -230,7 +230,7 @@ Class Hotkey
     ''' <summary>
     ''' mHotkey must not be Nothing, since its members are read directly.
     ''' </summary>
-    Public Function Equals(mHotkey As Hotkey) As Boolean
+    Public Overloads Function Equals(mHotkey As Hotkey) As Boolean
         If Me.AltKey <> mHotkey.AltKey Then Return False
         If Me.CtrlKey <> mHotkey.CtrlKey Then Return False
         If Me.ShiftKey <> mHotkey.ShiftKey Then Return False

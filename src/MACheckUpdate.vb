@@ -9,16 +9,15 @@ Public Class MACheckUpdate
     Dim newVersion As Version = New Version("0.0.0.0")
 
     Public Function CheckUpdate() As Boolean
-        Dim upto_date As Boolean = False
+        Dim newerVersionFound As Boolean = False
         ' A build number of 0 selects the release file; any other value selects the beta file.
         If My.Application.Info.Version.Build = 0 Then
-            upto_date = CheckUpdate(My.Settings.GAVersionFile)
+            newerVersionFound = CheckUpdate(My.Settings.GAVersionFile)
         Else
-            upto_date = CheckUpdate(My.Settings.BetaVersionFile)
+            newerVersionFound = CheckUpdate(My.Settings.BetaVersionFile)
         End If
 
-        ' True here means a strictly newer version was found.
-        If upto_date Then
+        If newerVersionFound Then
             AskToDownload(newVersion)
             Return True
         Else

@@ -60,8 +60,8 @@ Public Class MAButtonData
                     ' The comparison follows the current culture and ignores case, so "app" and
                     ' "App" compare equal and their order after an unstable sort is not fixed. A
                     ' Nothing buttonText sorts before any text.
-                    Dim compararer As New System.Collections.CaseInsensitiveComparer
-                    retval = compararer.Compare(x.buttonText, y.buttonText)
+                    Dim comparer As New System.Collections.CaseInsensitiveComparer
+                    retval = comparer.Compare(x.buttonText, y.buttonText)
                     Return retval
                 End If
             End If
@@ -85,8 +85,8 @@ Public Class MAButtonData
                     Return -1
                 Else
                     Dim retval As Integer
-                    Dim compararer As New System.Collections.CaseInsensitiveComparer
-                    retval = compararer.Compare(x.fileName, y.fileName)
+                    Dim comparer As New System.Collections.CaseInsensitiveComparer
+                    retval = comparer.Compare(x.fileName, y.fileName)
                     Return retval
                 End If
             End If

@@ -99,13 +99,13 @@ Public Class MAShell32
                 ElseIf FileUtils.Path.IsUNC(fileName) Then
                     Dim tmpFile As FileStream = Nothing
                     Try
-                        Dim strExtention As String = Path.GetExtension(fileName)
+                        Dim strExtension As String = Path.GetExtension(fileName)
                         ' Icon.ExtractAssociatedIcon does not accept UNC paths, so icon containers
                         ' on a share are read directly at index 0.
-                        If (strExtention.ToLower = ".exe" OrElse
-                           strExtention.ToLower = ".ico" OrElse
-                           strExtention.ToLower = ".icl" OrElse
-                           strExtention.ToLower = ".dll") Then
+                        If (strExtension.ToLower = ".exe" OrElse
+                           strExtension.ToLower = ".ico" OrElse
+                           strExtension.ToLower = ".icl" OrElse
+                           strExtension.ToLower = ".dll") Then
                             icon = MAShell32.ExtractIcon(fileName, 0)
 
                         Else

@@ -24,8 +24,8 @@ Partial Class dlgOptions
     Private Sub InitializeComponent()
         Dim Label1 As System.Windows.Forms.Label
         Dim Label2 As System.Windows.Forms.Label
-        Me.rbtTabSselectionBrowsingOnMouseOver = New System.Windows.Forms.RadioButton
-        Me.rbtTabSselectionBrowsingOnMouseShake = New System.Windows.Forms.RadioButton
+        Me.rbtTabSelectionBrowsingOnMouseOver = New System.Windows.Forms.RadioButton
+        Me.rbtTabSelectionBrowsingOnMouseShake = New System.Windows.Forms.RadioButton
         Me.chkAutoselecttab = New System.Windows.Forms.CheckBox
         Me.TableLayoutPanel1 = New System.Windows.Forms.TableLayoutPanel
         Me.OK_Button = New System.Windows.Forms.Button
@@ -65,27 +65,27 @@ Partial Class dlgOptions
         Label2.TabIndex = 8
         Label2.Text = "拖放选项卡激活延迟 (毫秒)"
         '
-        'rbtTabSselectionBrowsingOnMouseOver
+        'rbtTabSelectionBrowsingOnMouseOver
         '
-        Me.rbtTabSselectionBrowsingOnMouseOver.AutoSize = True
-        Me.rbtTabSselectionBrowsingOnMouseOver.Location = New System.Drawing.Point(47, 159)
-        Me.rbtTabSselectionBrowsingOnMouseOver.Name = "rbtTabSselectionBrowsingOnMouseOver"
-        Me.rbtTabSselectionBrowsingOnMouseOver.Size = New System.Drawing.Size(97, 17)
-        Me.rbtTabSselectionBrowsingOnMouseOver.TabIndex = 4
-        Me.rbtTabSselectionBrowsingOnMouseOver.TabStop = True
-        Me.rbtTabSselectionBrowsingOnMouseOver.Text = "当鼠标移动"
-        Me.rbtTabSselectionBrowsingOnMouseOver.UseVisualStyleBackColor = True
+        Me.rbtTabSelectionBrowsingOnMouseOver.AutoSize = True
+        Me.rbtTabSelectionBrowsingOnMouseOver.Location = New System.Drawing.Point(47, 159)
+        Me.rbtTabSelectionBrowsingOnMouseOver.Name = "rbtTabSelectionBrowsingOnMouseOver"
+        Me.rbtTabSelectionBrowsingOnMouseOver.Size = New System.Drawing.Size(97, 17)
+        Me.rbtTabSelectionBrowsingOnMouseOver.TabIndex = 4
+        Me.rbtTabSelectionBrowsingOnMouseOver.TabStop = True
+        Me.rbtTabSelectionBrowsingOnMouseOver.Text = "当鼠标移动"
+        Me.rbtTabSelectionBrowsingOnMouseOver.UseVisualStyleBackColor = True
         '
-        'rbtTabSselectionBrowsingOnMouseShake
+        'rbtTabSelectionBrowsingOnMouseShake
         '
-        Me.rbtTabSselectionBrowsingOnMouseShake.AutoSize = True
-        Me.rbtTabSselectionBrowsingOnMouseShake.Location = New System.Drawing.Point(47, 182)
-        Me.rbtTabSselectionBrowsingOnMouseShake.Name = "rbtTabSselectionBrowsingOnMouseShake"
-        Me.rbtTabSselectionBrowsingOnMouseShake.Size = New System.Drawing.Size(105, 17)
-        Me.rbtTabSselectionBrowsingOnMouseShake.TabIndex = 5
-        Me.rbtTabSselectionBrowsingOnMouseShake.TabStop = True
-        Me.rbtTabSselectionBrowsingOnMouseShake.Text = "当鼠标抖动"
-        Me.rbtTabSselectionBrowsingOnMouseShake.UseVisualStyleBackColor = True
+        Me.rbtTabSelectionBrowsingOnMouseShake.AutoSize = True
+        Me.rbtTabSelectionBrowsingOnMouseShake.Location = New System.Drawing.Point(47, 182)
+        Me.rbtTabSelectionBrowsingOnMouseShake.Name = "rbtTabSelectionBrowsingOnMouseShake"
+        Me.rbtTabSelectionBrowsingOnMouseShake.Size = New System.Drawing.Size(105, 17)
+        Me.rbtTabSelectionBrowsingOnMouseShake.TabIndex = 5
+        Me.rbtTabSelectionBrowsingOnMouseShake.TabStop = True
+        Me.rbtTabSelectionBrowsingOnMouseShake.Text = "当鼠标抖动"
+        Me.rbtTabSelectionBrowsingOnMouseShake.UseVisualStyleBackColor = True
         '
         'chkAutoselecttab
         '
@@ -147,8 +147,8 @@ Partial Class dlgOptions
         Me.tbpAppearance.Controls.Add(Me.chkShowInTaskbar)
         Me.tbpAppearance.Controls.Add(Me.txtDnDtabactivationdelay)
         Me.tbpAppearance.Controls.Add(Label2)
-        Me.tbpAppearance.Controls.Add(Me.rbtTabSselectionBrowsingOnMouseShake)
-        Me.tbpAppearance.Controls.Add(Me.rbtTabSselectionBrowsingOnMouseOver)
+        Me.tbpAppearance.Controls.Add(Me.rbtTabSelectionBrowsingOnMouseShake)
+        Me.tbpAppearance.Controls.Add(Me.rbtTabSelectionBrowsingOnMouseOver)
         Me.tbpAppearance.Controls.Add(Label1)
         Me.tbpAppearance.Controls.Add(Me.txtMaximumbuttontextdisplayed)
         Me.tbpAppearance.Controls.Add(Me.chkAutoselecttab)
@@ -269,8 +269,8 @@ Partial Class dlgOptions
     Friend WithEvents chkAutosavefile As System.Windows.Forms.CheckBox
     Friend WithEvents chkShowWindowOnStartup As System.Windows.Forms.CheckBox
     Friend WithEvents txtMaximumbuttontextdisplayed As System.Windows.Forms.TextBox
-    Friend WithEvents rbtTabSselectionBrowsingOnMouseOver As System.Windows.Forms.RadioButton
-    Friend WithEvents rbtTabSselectionBrowsingOnMouseShake As System.Windows.Forms.RadioButton
+    Friend WithEvents rbtTabSelectionBrowsingOnMouseOver As System.Windows.Forms.RadioButton
+    Friend WithEvents rbtTabSelectionBrowsingOnMouseShake As System.Windows.Forms.RadioButton
     Friend WithEvents chkAutoselecttab As System.Windows.Forms.CheckBox
     Friend WithEvents txtDnDtabactivationdelay As System.Windows.Forms.TextBox
     Friend WithEvents chkShowInTaskbar As System.Windows.Forms.CheckBox

@@ -41,8 +41,8 @@ Public Class dlgOptions
         My.Settings.mnuSettingsOptionschkMinimizeOnClose = Me.chkMinimizeOnClose.Checked
         My.Settings.mnuSettingsOptionschkAutoselecttab = Me.chkAutoselecttab.Checked
         ' Both radio states are saved even while they are disabled.
-        My.Settings.mnuSettingsOptionsrbtAutoselecttabOnmouseover = Me.rbtTabSselectionBrowsingOnMouseOver.Checked
-        My.Settings.mnuSettingsOptionsrbtAutoselecttabOnMouseShake = Me.rbtTabSselectionBrowsingOnMouseShake.Checked
+        My.Settings.mnuSettingsOptionsrbtAutoselecttabOnmouseover = Me.rbtTabSelectionBrowsingOnMouseOver.Checked
+        My.Settings.mnuSettingsOptionsrbtAutoselecttabOnMouseShake = Me.rbtTabSelectionBrowsingOnMouseShake.Checked
         My.Settings.mnuSettingsOptionschkAutosavefile = Me.chkAutosavefile.Checked
         My.Settings.mnuSettingsOptionschkShowWindowOnStartup = Me.chkShowWindowOnStartup.Checked
         ' Reached only after both text fields have passed their checks above.
@@ -67,8 +67,8 @@ Public Class dlgOptions
         Me.chkShowInTaskbar.Checked = My.Settings.mnuSettingsOptionschkShowInTaskbar
         Me.chkMinimizeOnClose.Checked = My.Settings.mnuSettingsOptionschkMinimizeOnClose
         Me.chkAutoselecttab.Checked = My.Settings.mnuSettingsOptionschkAutoselecttab
-        Me.rbtTabSselectionBrowsingOnMouseOver.Checked = My.Settings.mnuSettingsOptionsrbtAutoselecttabOnmouseover
-        Me.rbtTabSselectionBrowsingOnMouseShake.Checked = My.Settings.mnuSettingsOptionsrbtAutoselecttabOnMouseShake
+        Me.rbtTabSelectionBrowsingOnMouseOver.Checked = My.Settings.mnuSettingsOptionsrbtAutoselecttabOnmouseover
+        Me.rbtTabSelectionBrowsingOnMouseShake.Checked = My.Settings.mnuSettingsOptionsrbtAutoselecttabOnMouseShake
         Me.chkAutosavefile.Checked = My.Settings.mnuSettingsOptionschkAutosavefile
         Me.chkShowWindowOnStartup.Checked = My.Settings.mnuSettingsOptionschkShowWindowOnStartup
         Me.txtMaximumbuttontextdisplayed.Text = CStr(My.Settings.txtMaximumbuttontextdisplayed)
@@ -89,11 +89,11 @@ Public Class dlgOptions
     ''' </summary>
     Private Sub UpdateControls()
         If chkAutoselecttab.Checked = True Then
-            rbtTabSselectionBrowsingOnMouseOver.Enabled = True
-            rbtTabSselectionBrowsingOnMouseShake.Enabled = True
+            rbtTabSelectionBrowsingOnMouseOver.Enabled = True
+            rbtTabSelectionBrowsingOnMouseShake.Enabled = True
         Else
-            rbtTabSselectionBrowsingOnMouseOver.Enabled = False
-            rbtTabSselectionBrowsingOnMouseShake.Enabled = False
+            rbtTabSelectionBrowsingOnMouseOver.Enabled = False
+            rbtTabSelectionBrowsingOnMouseShake.Enabled = False
         End If
     End Sub
 

@@ -54,9 +54,9 @@ Friend Class TabButtonCollection
                 If TypeOf tbl Is tblMA Then
                     For Each toptable As Control In tbl.Controls
                         If TypeOf toptable Is TableLayoutPanel Then
-                            For Each fluid As Control In CType(toptable, TableLayoutPanel).Controls
-                                If TypeOf fluid Is TableLayoutPanel Then
-                                    For Each mabutton As Control In fluid.Controls
+                            For Each keyrow As Control In CType(toptable, TableLayoutPanel).Controls
+                                If TypeOf keyrow Is TableLayoutPanel Then
+                                    For Each mabutton As Control In keyrow.Controls
                                         If TypeOf mabutton Is btnMA Then
                                             ButtonList.Add(mabutton)
                                         End If

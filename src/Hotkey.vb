@@ -274,7 +274,7 @@ Class Hotkey
         Try
             tempKey = [Enum].Parse(GetType(Keys), key, True)
         Catch ex As Exception
-            tempKey = [Enum].Parse(GetType(Keys), CInt(Keys.Oemtilde), True)
+            tempKey = Keys.Oemtilde
         End Try
 
         Return tempKey

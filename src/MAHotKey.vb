@@ -36,7 +36,7 @@ Class MAHotKey
             value = [Enum].Parse(GetType(Keys), key, True)
         Catch ex As Exception
             ' This keeps the hot key usable when the stored setting does not parse.
-            value = [Enum].Parse(GetType(Keys), Keys.Oemtilde, True)
+            value = Keys.Oemtilde
         End Try
 
         Return value

@@ -54,7 +54,7 @@ Friend Class TabButtonCollection
                 If TypeOf tbl Is tblMA Then
                     For Each toptable As Control In tbl.Controls
                         If TypeOf toptable Is TableLayoutPanel Then
-                            For Each keyrow As Control In CType(toptable, TableLayoutPanel).Controls
+                            For Each keyrow As Control In toptable.Controls
                                 If TypeOf keyrow Is TableLayoutPanel Then
                                     For Each mabutton As Control In keyrow.Controls
                                         If TypeOf mabutton Is btnMA Then

@@ -102,8 +102,6 @@ Public Class FavoritesButton
     'User dragged something on the button
     Private Sub btnKey_DragDrop(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles btnKey.DragDrop
 
-        Dim nQuestion As String = "替换 '" & Me.LabelKeyText & "' 键?"
-
         'Dropped a File from Windows
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
 
@@ -720,7 +718,7 @@ Public Class FavoritesButton
 
         'Verify to proceed the delete
         If askToDelete Then
-            Dim result As MsgBoxResult = MsgBox(String.Format("删除 '( {0} ) {1}' 按钮?", LabelKeyText, ButtonText), CType(MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, MsgBoxStyle), "删除键")
+            Dim result As MsgBoxResult = MsgBox(String.Format("删除 '( {0} ) {1}' 按钮?", LabelKeyText, ButtonText), MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "删除键")
 
             If result = MsgBoxResult.No Then Exit Sub
         End If
@@ -765,7 +763,7 @@ Public Class FavoritesButton
         If Not IsEmpty Then
 
             'Verify to replace the key
-            Dim result As MsgBoxResult = MsgBox(String.Format("替换按钮 '( {0} ) {1}' 为 '{2}'?", LabelKeyText, ButtonText, filename), CType(MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, MsgBoxStyle), "替换键")
+            Dim result As MsgBoxResult = MsgBox(String.Format("替换按钮 '( {0} ) {1}' 为 '{2}'?", LabelKeyText, ButtonText, filename), MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "替换键")
 
             If result = MsgBoxResult.No Then Exit Sub
         End If
@@ -923,7 +921,7 @@ Public Class FavoritesButton
     Public Sub LaunchFile()
 
         Dim Run As Boolean = True
-        Dim Button = FindRow()
+        Dim button = FindRow()
         If button Is Nothing Then Exit Sub
 
         Dim MainForm As frmMain = CType(ParentForm, frmMain)

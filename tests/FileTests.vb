@@ -1,4 +1,4 @@
-''' <summary>.mal files and tabs (jobs 5 and 6).</summary>
+''' <summary>.mal files and tabs.</summary>
 Public Class FileTests
     Inherits Ui
 

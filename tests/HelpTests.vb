@@ -1,6 +1,6 @@
 Imports System.Net
 
-''' <summary>Help: the check for a new version against a local server, and the licence (job 10).</summary>
+''' <summary>Help: the check for a new version against a local server, and the licence.</summary>
 Public Class HelpTests
     Inherits Ui
 

@@ -1,4 +1,4 @@
-''' <summary>Launching, assigning and editing keys of both kinds (jobs 2, 3 and 4).</summary>
+''' <summary>Launching, assigning and editing keys of both kinds.</summary>
 Public Class KeyTests
     Inherits Ui
 

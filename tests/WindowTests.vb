@@ -1,4 +1,4 @@
-''' <summary>The window, the View menu, the hotkey and the options (jobs 7, 8 and 9).</summary>
+''' <summary>The window, the View menu, the hotkey and the options.</summary>
 Public Class WindowTests
     Inherits Ui
 

@@ -376,7 +376,7 @@ Public Class FavoritesButton
                 dlgButtonInfo.cboWindowstyle.SelectedIndex = m_ProcessWindowStyle
                 dlgButtonInfo.WindowStyleEx = m_WindowStyleEx
                 dlgButtonInfo.txtWindowmovedelay.Text = m_WindowMoveDelay
-                dlgButtonInfo.cboRunasadmin.Checked = m_RunAsAdmin
+                dlgButtonInfo.chkRunasadmin.Checked = m_RunAsAdmin
             Else
                 dlgButtonInfo.txtName.Text = button.buttonText
                 dlgButtonInfo.txtTarget.Text = button.fileName
@@ -389,7 +389,7 @@ Public Class FavoritesButton
                 dlgButtonInfo.cboWindowstyle.SelectedIndex = button.windowStyle
                 dlgButtonInfo.WindowStyleEx = button.windowStyleEx
                 dlgButtonInfo.txtWindowmovedelay.Text = button.windowMoveDelay
-                dlgButtonInfo.cboRunasadmin.Checked = button.runAsAdmin
+                dlgButtonInfo.chkRunasadmin.Checked = button.runAsAdmin
             End If
 
             'Set the data for the properties
@@ -406,7 +406,7 @@ Public Class FavoritesButton
                               dlgButtonInfo.cboWindowstyle.SelectedIndex, _
                               dlgButtonInfo.WindowStyleEx, _
                               dlgButtonInfo.txtWindowmovedelay.Text, _
-                              dlgButtonInfo.cboRunasadmin.Checked)
+                              dlgButtonInfo.chkRunasadmin.Checked)
             End If
         End Using
     End Sub

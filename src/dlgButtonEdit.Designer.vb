@@ -30,7 +30,7 @@ Partial Class dlgButtonEdit
         Me.cboWindowstyle = New System.Windows.Forms.ComboBox()
         Me.cboWindowStyleEx = New System.Windows.Forms.ComboBox()
         Me.txtWindowmovedelay = New System.Windows.Forms.TextBox()
-        Me.cboRunasadmin = New System.Windows.Forms.CheckBox()
+        Me.chkRunasadmin = New System.Windows.Forms.CheckBox()
         Me.OK_Button = New System.Windows.Forms.Button()
         Me.Cancel_Button = New System.Windows.Forms.Button()
         Me.tlpFields.SuspendLayout()
@@ -48,7 +48,7 @@ Partial Class dlgButtonEdit
         Me.tlpFields.Padding = New System.Windows.Forms.Padding(6)
         Me.tlpFields.RowCount = 10
         Dim labels As String() = {"名称:", "目标:", "参数:", "起始位置:", "图标:", "窗口样式:", "窗口位置:", "窗口移动延迟 (毫秒):", "", ""}
-        Dim fields As System.Windows.Forms.Control() = {Me.txtName, Me.txtTarget, Me.txtArguments, Me.txtStartin, Me.picIcon, Me.cboWindowstyle, Me.cboWindowStyleEx, Me.txtWindowmovedelay, Me.cboRunasadmin, Me.OK_Button}
+        Dim fields As System.Windows.Forms.Control() = {Me.txtName, Me.txtTarget, Me.txtArguments, Me.txtStartin, Me.picIcon, Me.cboWindowstyle, Me.cboWindowStyleEx, Me.txtWindowmovedelay, Me.chkRunasadmin, Me.OK_Button}
         For i As Integer = 0 To 9
             Me.tlpFields.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.AutoSize))
             Me.tlpFields.Controls.Add(New System.Windows.Forms.Label() With {.Text = labels(i), .AutoSize = True, .Anchor = System.Windows.Forms.AnchorStyles.Left}, 0, i)
@@ -88,11 +88,11 @@ Partial Class dlgButtonEdit
         Me.cboWindowStyleEx.Items.AddRange(New Object() {"不移动", "左半屏", "右半屏", "上半屏", "下半屏", "左上", "左下", "右上", "右下"})
         Me.cboWindowStyleEx.Name = "cboWindowStyleEx"
         '
-        'cboRunasadmin
+        'chkRunasadmin
         '
-        Me.cboRunasadmin.AutoSize = True
-        Me.cboRunasadmin.Name = "cboRunasadmin"
-        Me.cboRunasadmin.Text = "以管理员身份运行"
+        Me.chkRunasadmin.AutoSize = True
+        Me.chkRunasadmin.Name = "chkRunasadmin"
+        Me.chkRunasadmin.Text = "以管理员身份运行"
         '
         'OK_Button
         '
@@ -138,7 +138,7 @@ Partial Class dlgButtonEdit
     Friend WithEvents cboWindowstyle As System.Windows.Forms.ComboBox
     Friend WithEvents cboWindowStyleEx As System.Windows.Forms.ComboBox
     Friend WithEvents txtWindowmovedelay As System.Windows.Forms.TextBox
-    Friend WithEvents cboRunasadmin As System.Windows.Forms.CheckBox
+    Friend WithEvents chkRunasadmin As System.Windows.Forms.CheckBox
     Friend WithEvents OK_Button As System.Windows.Forms.Button
     Friend WithEvents Cancel_Button As System.Windows.Forms.Button
 

@@ -90,7 +90,7 @@ Public Class KeyTests
                          dialog.txtArguments.Text = "-x"
                          dialog.cboWindowstyle.SelectedIndex = ProcessWindowStyle.Maximized
                          dialog.WindowStyleEx = WS_STYLEEX.TopRight
-                         dialog.cboRunasadmin.Checked = True
+                         dialog.chkRunasadmin.Checked = True
                          dialog.btnChangeIcon.PerformClick()
                          dialog.OK_Button.PerformClick()
                      End Sub)

@@ -134,15 +134,14 @@ Public Class FavoritesButton
             End If
 
 
-            'Dropped button from the Program List
+            'Dropped a key from a tab
         ElseIf e.Data.GetDataPresent(GetType(btnMA)) Then
 
-            'Get data from listbox
+            'Get data from the key
             Dim nButton As btnMA = CType(e.Data.GetData(GetType(btnMA)), btnMA)
 
-            ' Program list items are accepted only as copies.
+            ' A key from a tab is accepted only as a copy.
             If e.Effect = DragDropEffects.Copy Then
-                'Insert button only from Windows Program List, currently (idx locationg, etc)
                 SetData(nButton.GetData)
             End If
 
@@ -298,7 +297,7 @@ Public Class FavoritesButton
     'Show just what menu items are enabled since we are using a generic Context Menu for every item
     Private Sub cmsKey_Opening(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles cmsKey.Opening
 
-        'if FavoritesKeyboardButton has no text
+        'if the key is empty
         If IsEmpty Then
 
             cmsKeyDelete.Enabled = False

@@ -16,7 +16,7 @@ Public Class MAShell32
     ''' Evaluated once when the type initializes; ExtractDefaultIcon returns this bitmap for every
     ''' folder.
     ''' </summary>
-    Public Shared ReadOnly explorerIcon As Bitmap = Icon.ExtractAssociatedIcon(explorerPath).ToBitmap
+    Public Shared ReadOnly explorerIcon As Bitmap = AssociatedIconBitmap(explorerPath)
 
 
     'アイコンを持っているファイルパスと、インデックスを指定し、アイコンを取り出す
@@ -65,6 +65,13 @@ Public Class MAShell32
     End Function
 
 
+    ''' <summary>The bitmap of the file's associated icon; the Icon itself is disposed.</summary>
+    Private Shared Function AssociatedIconBitmap(fileName As String) As Bitmap
+        Using fileIcon As Icon = Icon.ExtractAssociatedIcon(fileName)
+            Return fileIcon.ToBitmap
+        End Using
+    End Function
+
     ''' <summary>
     ''' Returns AppDefaultIcon for a missing path or on any exception, and the explorer icon for a
     ''' folder.
@@ -89,7 +96,7 @@ Public Class MAShell32
                     bRet = DisableFsRedirection(oldValue)
 
                     Try
-                        icon = System.Drawing.Icon.ExtractAssociatedIcon(fileName).ToBitmap
+                        icon = AssociatedIconBitmap(fileName)
                     Finally
                         ' Redirection is restored only when turning it off succeeded.
                         If bRet = True Then
@@ -116,7 +123,7 @@ Public Class MAShell32
 
                             tmpFile = File.Create(tmpFilePath)
 
-                            icon = System.Drawing.Icon.ExtractAssociatedIcon(tmpFilePath).ToBitmap
+                            icon = AssociatedIconBitmap(tmpFilePath)
 
                             ' The stream must be closed before the file can be deleted.
                             tmpFile.Close()
@@ -132,9 +139,7 @@ Public Class MAShell32
                     End Try
 
                 Else
-                    Using fileIcon As System.Drawing.Icon = System.Drawing.Icon.ExtractAssociatedIcon(fileName)
-                        icon = fileIcon.ToBitmap
-                    End Using
+                    icon = AssociatedIconBitmap(fileName)
                 End If
 
             ElseIf FileUtils.DirectoryExists(fileName) Then
